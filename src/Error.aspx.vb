@@ -1,4 +1,3 @@
-Imports System.Threading.Thread
 Imports System.Threading
 
 Public Class _Error
@@ -13,8 +12,8 @@ Public Class _Error
     Protected Sub Page_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         ' Holds the request thread for three seconds so the asynchronous loading indicator stays
         ' visible.
-        System.Threading.Thread.Sleep(3000)
-        ExceptionLabel.Text = System.DateTime.Now.ToLongTimeString
+        Thread.Sleep(3000)
+        ExceptionLabel.Text = DateTime.Now.ToLongTimeString
     End Sub
 
 End Class

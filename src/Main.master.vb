@@ -7,7 +7,7 @@ Public Class Main
         For Each item As RadPanelItem In ProgressPanelBar.GetAllItems()
             ' Only items that have children are forced open, leaves are skipped. This runs every
             ' request, so collapsed parents reopen.
-            If Not item.Items.Count <= 0 AndAlso Not item.Expanded Then
+            If item.Items.Count > 0 AndAlso Not item.Expanded Then
                 item.Expanded = True
             End If
         Next
